@@ -1,0 +1,4 @@
+Module BrowserState
+  Public BrowserForm As EasyRoute.BrowserFrm
+  Public IsBrowserOpen As Boolean
+End Module
