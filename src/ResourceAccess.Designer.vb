@@ -39,4 +39,24 @@ Friend Module ResourceAccess
             resourceCulture = value
         End Set
     End Property
+    
+    '<summary>
+    '  Looks up a localized resource of type System.Drawing.Bitmap.
+    '</summary>
+    Friend ReadOnly Property document_edit() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("document_edit", resourceCulture)
+            Return CType(obj,System.Drawing.Bitmap)
+        End Get
+    End Property
+    
+    '<summary>
+    '  Looks up a localized resource of type System.Drawing.Bitmap.
+    '</summary>
+    Friend ReadOnly Property paypal() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("paypal", resourceCulture)
+            Return CType(obj,System.Drawing.Bitmap)
+        End Get
+    End Property
 End Module

@@ -1,0 +1,3 @@
+Public Class BrowserFrm
+   Inherits System.Windows.Forms.Form
+End Class
